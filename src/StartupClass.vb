@@ -5,9 +5,14 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Security.Cryptography
 
 ''' <summary>
-''' Declares no members, so it holds no state or behaviour.
+''' Holds the program's start: Sub Main runs the licence information form eLInfo.
 ''' </summary>
 Public Class StartupClass
 
+    <STAThread()>
+    Public Shared Sub Main()
+        Application.EnableVisualStyles()
+        Application.Run(New eLInfo)
+    End Sub
 
 End Class
