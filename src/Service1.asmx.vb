@@ -309,7 +309,7 @@ Public Class Service1
         Dim secbinding As New ServiceModel.BasicHttpsBinding
         ' Change the size to 1MB to make sure that all licenses can be queried as they returned over max size for some AAs
         secbinding.MaxReceivedMessageSize = 1000000
-        Dim secAdd As New ServiceModel.EndpointAddress("https://my.nalpeiron.com/shaferws.asmx")
+        Dim secAdd As New ServiceModel.EndpointAddress(System.Configuration.ConfigurationManager.AppSettings("LicensingServiceAddress"))
         Dim endName As String = "RalvevexWSSoap12"
         Dim webserv As Nalpeiron.RalvevexWSSoapClient = New Nalpeiron.RalvevexWSSoapClient(secbinding, secAdd)
         webserv.Open()
@@ -693,7 +693,7 @@ Public Class Service1
             ' Fill the header row with Features
 
             If xmlDoc.ChildNodes(0).ChildNodes.Count > 0 Then
-                For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes(0).ChildNodes
+                For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes
                     Dim vCaption As String = ""
                     Dim vSkip As Boolean = True
                     Select Case Node.Name
@@ -720,7 +720,7 @@ Public Class Service1
         Dim tblLicInfoRow As DataRow = tblComputerInfo.NewRow
 
         If xmlDoc.ChildNodes(0).ChildNodes.Count > 0 Then
-            For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes(0).ChildNodes
+            For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes
                 tblLicInfoRow(Node.Name) = Node.InnerText.ToString
             Next
         Else

@@ -13,7 +13,7 @@ Public Class eLInfo
 
         Dim basicb As New BasicHttpsBinding
         basicb.MaxReceivedMessageSize = 1000000
-        Dim ea As New EndpointAddress("https://licensing.example/Service1.svc")
+        Dim ea As New EndpointAddress(System.Configuration.ConfigurationManager.AppSettings("UsageDataServiceAddress"))
         serv = New LorraFenWCF.Service1Client(basicb, ea)
 
         tabControlMain.TabPages.RemoveAt(2)
