@@ -11,6 +11,9 @@ Public Class StartupClass
 
     <STAThread()>
     Public Shared Sub Main()
+        ' The form calls its web services synchronously on this thread. Under Mono, a reply that
+        ' continues on the form's synchronization context would wait for this thread forever.
+        WindowsFormsSynchronizationContext.AutoInstall = False
         Application.EnableVisualStyles()
         Application.Run(New eLInfo)
     End Sub

@@ -6,17 +6,22 @@
 set -euo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 run=/tmp/codebase-stand-ins
-pkill -f "fastcgi-mono-server4.*codebase" 2>/dev/null || true
-[ -f $run/nginx.pid ] && nginx -p $run -c $run/nginx.conf -s stop 2>/dev/null || true
-mkdir -p $run/logs
+# Stops what an earlier start left running.
+[ -f $run/nginx.pid ] && pkill -F $run/nginx.pid || true
+pkill -f "fastcgi-mono-server4.*codebase" || true
+while pgrep -f "fastcgi-mono-server4.*codebase|nginx: master process nginx -p $run" >/dev/null; do sleep 0.2; done
+rm -rf $run/logs; mkdir -p $run/logs
 dotnet build -v q -nologo "$root/stubs/Licensing/Licensing.vbproj"
 dotnet build -v q -nologo "$root/src/CodeBase.vbproj"
 
-# A certificate for localhost, added to the system's and so to Mono's trusted store.
-openssl req -x509 -newkey rsa:2048 -nodes -days 30 -subj /CN=localhost \
-  -addext "subjectAltName=DNS:localhost,IP:127.0.0.1" -keyout $run/key.pem -out $run/cert.pem 2>/dev/null
-cp $run/cert.pem /usr/local/share/ca-certificates/codebase-stand-ins.crt
-update-ca-certificates >/dev/null 2>&1
+# A certificate for localhost, added to the system's and so to Mono's trusted store. Mono's store
+# keeps the first certificate of a subject, so each new one gets a subject of its own.
+if [ ! -f $run/cert.pem ]; then
+  openssl req -x509 -newkey rsa:2048 -nodes -days 30 -subj "/CN=localhost/O=CodeBase stand-ins $(date +%s)" \
+    -addext "subjectAltName=DNS:localhost,IP:127.0.0.1" -keyout $run/key.pem -out $run/cert.pem 2>/dev/null
+  cp $run/cert.pem /usr/local/share/ca-certificates/codebase-stand-ins.crt
+  update-ca-certificates >/dev/null 2>&1
+fi
 
 site() { # port, fastcgi port, web root, tls
   cat <<CONF
@@ -36,11 +41,14 @@ CONF
 }
 {
   echo "pid $run/nginx.pid; error_log $run/logs/error.log; events {}"
-  echo "http { access_log $run/logs/access.log; client_body_temp_path $run; fastcgi_temp_path $run;"
+  echo "http { log_format timed '\$time_local \$request_time \$status \$request_length \$body_bytes_sent'; access_log $run/logs/access.log timed; client_body_temp_path $run; fastcgi_temp_path $run;"
   site 8441 9441 "$root/stubs/Licensing/web" ssl
   site 8080 9080 "$root/src" ""
   echo "}"
 } > $run/nginx.conf
 nginx -p $run -c $run/nginx.conf
-sleep 2
+# Ready once each page answers; the first answer also compiles the page.
+for page in https://localhost:8441/shaferws.asmx http://localhost:8080/Service1.asmx; do
+  curl -sf -o /dev/null --retry 30 --retry-all-errors --retry-delay 1 "$page?wsdl"
+done
 echo "stand-ins started"

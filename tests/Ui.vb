@@ -12,6 +12,8 @@ Module Ui
     ''' Opens eLInfo with the registration file that the README's start command uses.
     ''' </summary>
     Public Function OpenInfo() As eLInfo
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         Dim form As New eLInfo
         form.Show()
         Application.DoEvents()
