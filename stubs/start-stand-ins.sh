@@ -12,6 +12,7 @@ pkill -f "fastcgi-mono-server4.*codebase" || true
 while pgrep -f "fastcgi-mono-server4.*codebase|nginx: master process nginx -p $run" >/dev/null; do sleep 0.2; done
 rm -rf $run/logs; mkdir -p $run/logs
 dotnet build -v q -nologo "$root/stubs/Licensing/Licensing.vbproj"
+dotnet build -v q -nologo "$root/stubs/UsageData/UsageData.vbproj"
 dotnet build -v q -nologo "$root/src/CodeBase.vbproj"
 
 # A certificate for localhost, added to the system's and so to Mono's trusted store. Mono's store
@@ -22,6 +23,10 @@ if [ ! -f $run/cert.pem ]; then
   cp $run/cert.pem /usr/local/share/ca-certificates/codebase-stand-ins.crt
   update-ca-certificates >/dev/null 2>&1
 fi
+
+# The usage-data service's database.
+mysqladmin ping >/dev/null 2>&1 || /etc/init.d/mariadb start >/dev/null
+mysql < "$root/stubs/UsageData/usage-data.sql"
 
 site() { # port, fastcgi port, web root, tls
   cat <<CONF
@@ -43,12 +48,13 @@ CONF
   echo "pid $run/nginx.pid; error_log $run/logs/error.log; events {}"
   echo "http { log_format timed '\$time_local \$request_time \$status \$request_length \$body_bytes_sent'; access_log $run/logs/access.log timed; client_body_temp_path $run; fastcgi_temp_path $run;"
   site 8441 9441 "$root/stubs/Licensing/web" ssl
+  site 8442 9442 "$root/stubs/UsageData/web" ssl
   site 8080 9080 "$root/src" ""
   echo "}"
 } > $run/nginx.conf
 nginx -p $run -c $run/nginx.conf
 # Ready once each page answers; the first answer also compiles the page.
-for page in https://localhost:8441/shaferws.asmx http://localhost:8080/Service1.asmx; do
+for page in https://localhost:8441/shaferws.asmx https://localhost:8442/Service1.asmx http://localhost:8080/Service1.asmx; do
   curl -sf -o /dev/null --retry 30 --retry-all-errors --retry-delay 1 "$page?wsdl"
 done
 echo "stand-ins started"

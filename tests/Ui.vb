@@ -39,6 +39,18 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Clicks the check box in the first column of a row: it toggles while the cell is edited.
+    ''' </summary>
+    Public Sub ClickCheckBox(grid As DataGridView, row As Integer)
+        grid.CurrentCell = grid(0, row)
+        grid.BeginEdit(False)
+        Dim cell As DataGridViewCheckBoxCell = CType(grid.CurrentCell, DataGridViewCheckBoxCell)
+        cell.EditingCellFormattedValue = Not CBool(cell.EditingCellFormattedValue)
+        grid.NotifyCurrentCellDirty(True)
+        ClickCell(grid, 0, row)
+    End Sub
+
+    ''' <summary>
     ''' Runs action and returns the text of each message box it showed, answering each with OK. A
     ''' save dialog is answered with saveAs, or cancelled where saveAs is Nothing.
     ''' </summary>
