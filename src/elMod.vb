@@ -4,9 +4,9 @@
 ''' </summary>
 Module elMod
     ''' <summary>
-    ''' The plain-text registration file beside the program; its first line is the licence code.
+    ''' The plain-text registration file beside the program, which holds the licence code.
     ''' </summary>
-    Public Const elRegistrationFile As String = "Registration.txt"
+    Private Const elRegistrationFile As String = "Registration.txt"
 
     ''' <summary>
     ''' The key by which eLInfo looks the licence up; "" while none is registered.
