@@ -34,10 +34,13 @@ Public Class LicensingService
     End Function
 
     ''' <summary>
-    ''' The records of one kind whose child named key holds value.
+    ''' The records of one kind whose child named key holds value, read under the lock that
+    ''' DeleteLicenseCodeActivity takes.
     ''' </summary>
     Private Shared Function Find(kind As String, key As String, value As String) As IEnumerable(Of XmlElement)
-        Return Root.SelectNodes(kind).Cast(Of XmlElement).Where(Function(r) r(key) IsNot Nothing AndAlso r(key).InnerText = value).ToList
+        SyncLock GetType(LicensingService)
+            Return Root.SelectNodes(kind).Cast(Of XmlElement).Where(Function(r) r(key) IsNot Nothing AndAlso r(key).InnerText = value).ToList
+        End SyncLock
     End Function
 
     <WebMethod()>
@@ -65,9 +68,7 @@ Public Class LicensingService
 
     <WebMethod()>
     Public Function GetLicenseCodeActivity(Auth As String, Data As String) As String
-        SyncLock GetType(LicensingService)
-            Return "<activity>" & String.Concat(Find("activation", "licensecode", Field(Data, "licensecode")).Select(Function(a) a.OuterXml)) & "</activity>"
-        End SyncLock
+        Return "<activity>" & String.Concat(Find("activation", "licensecode", Field(Data, "licensecode")).Select(Function(a) a.OuterXml)) & "</activity>"
     End Function
 
     ''' <summary>
