@@ -46,7 +46,7 @@ CONF
 }
 {
   echo "pid $run/nginx.pid; error_log $run/logs/error.log; events {}"
-  echo "http { log_format timed '\$time_local \$request_time \$status \$request_length \$body_bytes_sent'; access_log $run/logs/access.log timed; client_body_temp_path $run; fastcgi_temp_path $run;"
+  echo "http { access_log $run/logs/access.log; client_body_temp_path $run; fastcgi_temp_path $run;"
   site 8441 9441 "$root/stubs/Licensing/web" ssl
   site 8442 9442 "$root/stubs/UsageData/web" ssl
   site 8080 9080 "$root/src" ""
