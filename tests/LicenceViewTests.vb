@@ -8,7 +8,7 @@ Public Class LicenceViewTests
     Public Sub StartUpShowsTheRegisteredLicence()
         Using form As eLInfo = OpenInfo()
             Assert.Equal(NetworkLicence, LicenceCodeBox(form).Text)
-            Assert.Equal({"Harbour Pump Works", "YES", "Expire Date", "2027-06-30", "4"},
+            Assert.Equal({"Harbour Pump Works", "YES", "Expire Date", "2027-06-30", CStr(Rows(form.grdCurrent).Count)},
                          {form.txtCompany.Text, form.txtEnabled.Text, form.txtType.Text, form.txtEndDate.Text, form.txtActiveCount.Text})
             Assert.Equal(String.Join(" ", Environment.GetCommandLineArgs.Skip(2)), form.txtMessage.Text)
 
@@ -65,6 +65,7 @@ Public Class LicenceViewTests
     <Fact>
     Public Sub DeactivateRemovesTheComputerAndASecondDeactivateFails()
         Using form As eLInfo = OpenInfo()
+            Dim active As Integer = CInt(form.txtActiveCount.Text)
             Dim row As Integer = Rows(form.grdCurrent).FindIndex(Function(r) r(0) = "DESIGN-LT07")
             Dim messages = Dialogs(Sub()
                                        ClickCell(form.grdCurrent, 3, row)
@@ -73,6 +74,7 @@ Public Class LicenceViewTests
             Assert.Equal({"Successfully deactivated license for computer ID ", "License deactivation failed for computer ID "}, messages)
             form.Button1.PerformClick()
             Assert.DoesNotContain(Rows(form.grdCurrent), Function(r) r(0) = "DESIGN-LT07")
+            Assert.Equal(CStr(active - 1), form.txtActiveCount.Text)
         End Using
     End Sub
 

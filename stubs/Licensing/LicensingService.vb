@@ -72,14 +72,20 @@ Public Class LicensingService
     End Function
 
     ''' <summary>
-    ''' Removes the activation of the licence code on the computer ID; OK when there was one.
+    ''' Removes the activation of the licence code on the computer ID; OK when there was one. An
+    ''' active one also leaves the licence's numactivations one lower.
     ''' </summary>
     <WebMethod()>
     Public Function DeleteLicenseCodeActivity(Auth As String, Data As String) As String
         Dim computer As String = Field(Data, "computerid")
+        Dim code As String = Field(Data, "licensecode")
         SyncLock GetType(LicensingService)
-            Dim activation = Find("activation", "licensecode", Field(Data, "licensecode")).FirstOrDefault(Function(a) a("computerid").InnerText = computer)
+            Dim activation = Find("activation", "licensecode", code).FirstOrDefault(Function(a) a("computerid").InnerText = computer)
             If activation Is Nothing Then Return "No activation of this licence code on computer ID " & computer
+            If activation("status").InnerText = "ACTIVATED" Then
+                Dim count As XmlElement = Find("licensecode", "licensecode", code).First()("numactivations")
+                count.InnerText = CStr(CInt(count.InnerText) - 1)
+            End If
             activation.ParentNode.RemoveChild(activation)
         End SyncLock
         Return "OK"
