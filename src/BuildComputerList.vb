@@ -202,7 +202,7 @@ Friend Class BuildCompanyInfoT
                 ci.LicenseCode = lic
                 ' Add throws on a key already present. The Catch below then ends the loop, so the
                 ' remaining codes for this company are not added.
-                HTCompany.Add(ci.CompanyID & "-" & lic, ci)
+                HTCompany.Add(ci.CompanyID & "-" & lic, New CompanyInfo With {.CompanyID = ci.CompanyID, .CompanyName = Name, .SalesForceID = SFID, .LicenseCode = lic, .numLicenses = ci.numLicenses})
             Next
         Catch ex As Exception
 

@@ -39,4 +39,16 @@ Public Class WebServiceTests
         Assert.Equal(Lines(first).Concat({"300;1;Added Here;4410-0000-0000-0300"}), Lines(GetAllLicenses()))
     End Sub
 
+    ''' <summary>
+    ''' BuildCompanyInfoT, the threaded builder of the companies' entries, against the same stand-in.
+    ''' </summary>
+    <Fact>
+    Public Sub CompanyInfoOfACompanyWithTwoLicencesKeepsEachLicenceCode()
+        Dim found As New SortedDictionary(Of String, Service1.CompanyInfo)
+        Dim builder As New BuildCompanyInfoT(New Service1.CompanyInfo With {.CompanyID = "205"}, found, "", New Nalpeiron.RalvevexWSSoapClient("RalvevexWSSoap"), New Threading.ManualResetEvent(False))
+        builder.ThreadPoolCallBack(0)
+        Assert.Equal({"205-4410-5512-8803-0142 Delta Process Design 4410-5512-8803-0142", "205-4410-5512-8803-0277 Delta Process Design 4410-5512-8803-0277"},
+                     found.Select(Function(pair) pair.Key & " " & pair.Value.CompanyName & " " & pair.Value.LicenseCode))
+    End Sub
+
 End Class
