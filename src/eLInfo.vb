@@ -299,6 +299,7 @@ Public Class eLInfo
 
                     For Y = 0 To datagrid.Columns.Count - 1
                         If Not datagrid.Rows(X).IsNewRow Then row(Y) = datagrid(Y, X).Value.ToString
+                        If Not datagrid.Rows(X).IsNewRow AndAlso row(Y).IndexOfAny({","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then row(Y) = """" & row(Y).Replace("""", """""") & """"
                     Next
                     If Not datagrid.Rows(X).IsNewRow Then strBuilder.AppendLine(String.Join(sDel, row))
                 Next

@@ -89,6 +89,11 @@ Public Class UsageTabsTests
             Assert.Equal(4, lines.Length)
             IO.File.Delete(file)
 
+            form.tabControlMain.SelectedTab = form.tbCurrent
+            Dialogs(Sub() form.btnRefresh.PerformClick(), file)
+            Assert.Contains("ENG-WS01,7F3A9C21B0D4E815,""Arrow, Fathom"",Deactivate", IO.File.ReadAllLines(file))
+            IO.File.Delete(file)
+
             Assert.Equal({"File saved To: "}, Dialogs(Sub() form.btnRefresh.PerformClick()))
             Assert.False(IO.File.Exists(file))
         End Using
