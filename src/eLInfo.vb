@@ -398,7 +398,8 @@ Public Class eLInfo
             End Select
             sql = sql.Replace("{MODULES}", names).Replace("{USERS}", users)
             sql = sql.Replace("{STARTDATE}", "'" & dtStart.Value.Year & "-" & dtStart.Value.Month & "-" & dtStart.Value.Day & "'")
-            sql = sql.Replace("{ENDDATE}", "'" & dtEnd.Value.Year & "-" & dtEnd.Value.Month & "-" & dtEnd.Value.Day & "'")
+            Dim dayAfterEnd As Date = dtEnd.Value.AddDays(1)
+            sql = sql.Replace("{ENDDATE}", "'" & dayAfterEnd.Year & "-" & dayAfterEnd.Month & "-" & dayAfterEnd.Day & "'")
             Dim dt2 As DataTable = GetData(sql)
             datagrid.DataSource = dt2
 
@@ -410,7 +411,7 @@ Public Class eLInfo
                 Next
             End If
         Catch ex As Exception
-            datagrid.DataSource = Nothing
+            If datagrid IsNot Nothing Then datagrid.DataSource = Nothing
             MsgBox(ex.ToString)
         End Try
         Me.Cursor = Cursors.Default
