@@ -22,8 +22,6 @@ Public Class Service1
 
         Dim ComponySearchAuth As String = "<auth><username>YOUR_USERNAME</username><password>YOUR_PASSWORD</password><customerid>YOUR_CUSTOMER_ID</customerid></auth>"
 
-        Dim strComponySearch As String = "<data><productid>YOUR_PRODUCT_ID</productid><licensecode></licensecode></data>"
-
         Dim xmlDoc = New XmlDocument()
 
         Dim tmpStr As String = webserv.GetRalvevexCompanyIDsandProducts(ComponySearchAuth)
@@ -56,8 +54,6 @@ Public Class Service1
         tblLicenses.Columns.Add(tblNumLICol)
         tblLicenses.Columns.Add(tblCompanyCol)
         tblLicenses.Columns.Add(tblLicCodeCol)
-
-        Dim isCompanyFound As Boolean = False
 
         For Each Company As CompanyInfo In HTCompany.Values
             Dim tblLicRow As DataRow = tblLicenses.NewRow
@@ -127,8 +123,6 @@ Public Class Service1
         Return Result
     End Function
     Public Sub BuildCompanyInfo(CompanyIds As List(Of String), Auth As String, webserv As Nalpeiron.RalvevexWSSoapClient, ByRef numLicenses As String)
-        Dim xmlDoc = New XmlDocument()
-
         Dim DirPath As String
         Dim fPath As Integer
 
@@ -310,7 +304,6 @@ Public Class Service1
         ' Change the size to 1MB to make sure that all licenses can be queried as they returned over max size for some AAs
         secbinding.MaxReceivedMessageSize = 1000000
         Dim secAdd As New ServiceModel.EndpointAddress(System.Configuration.ConfigurationManager.AppSettings("LicensingServiceAddress"))
-        Dim endName As String = "RalvevexWSSoap12"
         Dim webserv As Nalpeiron.RalvevexWSSoapClient = New Nalpeiron.RalvevexWSSoapClient(secbinding, secAdd)
         webserv.Open()
 
@@ -605,7 +598,6 @@ Public Class Service1
 
     Public Sub BuildComputerTable(tblCID As DataTable, Auth As String, webserv As Nalpeiron.RalvevexWSSoapClient)
 
-        Dim tblExpandColumns As Boolean = False
         Dim tblCNameCol As New DataColumn("computername", GetType(System.String))
         tblCNameCol.DefaultValue = ""
         tblCID.Columns.Add(tblCNameCol)
@@ -617,8 +609,6 @@ Public Class Service1
         Dim tblLicStatCol As New DataColumn("licensestatus", GetType(System.String))
         tblLicStatCol.DefaultValue = ""
         tblCID.Columns.Add(tblLicStatCol)
-
-        Dim tblLicCIDCol As New DataColumn("licensecode", GetType(System.String))
 
         For Each CIDItem As CIDStatus In CIDlist
             Try

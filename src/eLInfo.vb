@@ -316,7 +316,6 @@ Public Class eLInfo
         If Loading Then Return
         If RefreshGridNames Then
             Dim DT As DataTable = GetData("SELECT distinct  True as 'Check', ComputerName as 'Name', computerID as 'ID' FROM Item where LicenseCode = '" & Replace(LicenseCode, "'", "''") & "' order by ComputerName")
-            Dim str As String = ""
             For Each r As DataRow In DT.Rows
                 Dim s2 As String = r(1).ToString
                 If s2.Contains("\") Then
@@ -374,7 +373,6 @@ Public Class eLInfo
                     Me.Cursor = Cursors.Default
                     Return
                 Case tabControlMain.SelectedTab Is tbDuration
-                    sql = DurationTransformSQL
                     sql = DurationSQL
                     datagrid = grdDuration
                     ChartName = grDuration
