@@ -97,7 +97,7 @@ Friend Class BuildComputerTableT
                 ' Only children of the first top-level node are searched, and the name match is
                 ' case-sensitive. If there are several computername nodes, the last one wins.
                 For Each xnode As XmlNode In xDoc.ChildNodes(0).ChildNodes
-                    If xnode.Name = "computername" Then cidrw("computername") = xnode.InnerText.ToString
+                    If xnode.Name = "computername" Then cidrw("computername") = xnode.InnerText
                 Next
             End If
 

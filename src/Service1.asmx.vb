@@ -224,7 +224,7 @@ Public Class Service1
         Dim tblLicRow As DataRow = tblLicenses.NewRow
 
         For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes
-            tblLicRow(Node.Name) = Node.InnerText.ToString
+            tblLicRow(Node.Name) = Node.InnerText
 
             If Node.Name = "enabledforuse" Then
                 If tblLicRow(Node.Name) = "-1" Then
@@ -346,7 +346,7 @@ Public Class Service1
         Dim tblLicRow As DataRow = tblLicInfo.NewRow
 
         For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes
-            tblLicRow(Node.Name) = Node.InnerText.ToString
+            tblLicRow(Node.Name) = Node.InnerText
 
             If Node.Name = "enabledforuse" Then
                 If tblLicRow(Node.Name) = "-1" Then
@@ -397,7 +397,7 @@ Public Class Service1
                 For Each sNode As XmlNode In Node.ChildNodes
                     Try
                         If sNode.Name.StartsWith("M") Then
-                            elFeatures(sNode.Name.Substring(1)).EnabledM = IIf(sNode.InnerText.StartsWith("ON"), True, False)
+                            elFeatures(sNode.Name.Substring(1)).EnabledM = sNode.InnerText.StartsWith("ON")
                             If sNode.Attributes.Count = 3 Then
                                 elFeatures(sNode.Name.Substring(1)).SeatsTotal = Val(sNode.Attributes(1).InnerText)
                                 elFeatures(sNode.Name.Substring(1)).SeatsInUse = Val(sNode.Attributes(2).InnerText)
@@ -407,10 +407,10 @@ Public Class Service1
                                 Try
                                     If ANode.Attributes Is Nothing Then
 
-                                    ElseIf ActList.ContainsKey(ANode.Attributes(0).Value.ToString) Then
-                                        ActList(ANode.Attributes(0).Value.ToString) = ActList(ANode.Attributes(0).Value.ToString) & ", " & elFeatures(sNode.Name.Substring(1)).AAVersion
+                                    ElseIf ActList.ContainsKey(ANode.Attributes(0).Value) Then
+                                        ActList(ANode.Attributes(0).Value) = ActList(ANode.Attributes(0).Value) & ", " & elFeatures(sNode.Name.Substring(1)).AAVersion
                                     Else
-                                        ActList.Add(ANode.Attributes(0).Value.ToString, elFeatures(sNode.Name.Substring(1)).AAVersion)
+                                        ActList.Add(ANode.Attributes(0).Value, elFeatures(sNode.Name.Substring(1)).AAVersion)
 
                                     End If
 
@@ -419,7 +419,7 @@ Public Class Service1
                                 End Try
                             Next
                         ElseIf sNode.Name.StartsWith("S") Then
-                            elFeatures(sNode.Name.Substring(1)).EnabledS = IIf(sNode.InnerText.StartsWith("ON"), True, False)
+                            elFeatures(sNode.Name.Substring(1)).EnabledS = sNode.InnerText.StartsWith("ON")
                             If sNode.Attributes.Count = 3 Then
                                 elFeatures(sNode.Name.Substring(1)).SeatsTotal = Val(sNode.Attributes(1).InnerText)   ' Number of seats
                                 elFeatures(sNode.Name.Substring(1)).SeatsInUse = Val(sNode.Attributes(2).InnerText)
@@ -484,8 +484,8 @@ Public Class Service1
             AARow("Checked") = True
             AARow("Application") = ft.Name
             AARow("Version") = ft.Version
-            AARow("EnabledS") = IIf(ft.EnabledS = True, "YES", "NO")
-            AARow("EnabledM") = IIf(ft.EnabledM = True, "YES", "NO")
+            AARow("EnabledS") = IIf(ft.EnabledS, "YES", "NO")
+            AARow("EnabledM") = IIf(ft.EnabledM, "YES", "NO")
             AARow("SeatsTotal") = ft.SeatsTotal
             AARow("SeatsInUse") = ft.SeatsInUse
             If ft.EnabledM = False And ft.EnabledS = False Then
@@ -515,10 +515,10 @@ Public Class Service1
             Dim CStat As String = ""
             For Each sNode As XmlNode In Node.ChildNodes
                 If sNode.Name = "computerid" Then
-                    CID = sNode.InnerText.ToString
+                    CID = sNode.InnerText
                 End If
                 If sNode.Name = "status" Then
-                    CStat = sNode.InnerText.ToString
+                    CStat = sNode.InnerText
                     If CStat = "ACTIVATED" Then
                         CStat = "IN USE"
                         nodecount += 1
@@ -626,7 +626,7 @@ Public Class Service1
 
                 ElseIf xmlDoc.ChildNodes(0).ChildNodes.Count > 0 Then
                     For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes
-                        If Node.Name = "computername" Then tblIDRow("computername") = Node.InnerText.ToString
+                        If Node.Name = "computername" Then tblIDRow("computername") = Node.InnerText
                     Next
                 End If
 
@@ -711,7 +711,7 @@ Public Class Service1
 
         If xmlDoc.ChildNodes(0).ChildNodes.Count > 0 Then
             For Each Node As XmlNode In xmlDoc.ChildNodes(0).ChildNodes
-                tblLicInfoRow(Node.Name) = Node.InnerText.ToString
+                tblLicInfoRow(Node.Name) = Node.InnerText
             Next
         Else
             tblLicInfoRow("computerid") = CID
