@@ -118,9 +118,9 @@ Partial Class eLInfo
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lblStatus = New System.Windows.Forms.Label()
         Me.txtMessage = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnGet = New System.Windows.Forms.Button()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.btnRefresh = New System.Windows.Forms.Button()
+        Me.btnExport = New System.Windows.Forms.Button()
         Me.tabControlMain.SuspendLayout()
         Me.tbCurrent.SuspendLayout()
         CType(Me.grdCurrent, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -985,7 +985,7 @@ Partial Class eLInfo
         '
         Me.Panel1.Controls.Add(Me.lblStatus)
         Me.Panel1.Controls.Add(Me.txtMessage)
-        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.btnGet)
         Me.Panel1.Controls.Add(Me.lblInfoLicenseCode)
         Me.Panel1.Controls.Add(Me.lblEnabled)
         Me.Panel1.Controls.Add(Me.txtActiveCount)
@@ -1024,18 +1024,18 @@ Partial Class eLInfo
         Me.txtMessage.Size = New System.Drawing.Size(388, 84)
         Me.txtMessage.TabIndex = 94
         '
-        'Button1
+        'btnGet
         '
-        Me.Button1.Location = New System.Drawing.Point(332, 10)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(36, 20)
-        Me.Button1.TabIndex = 93
-        Me.Button1.Text = "Get"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnGet.Location = New System.Drawing.Point(332, 10)
+        Me.btnGet.Name = "btnGet"
+        Me.btnGet.Size = New System.Drawing.Size(36, 20)
+        Me.btnGet.TabIndex = 93
+        Me.btnGet.Text = "Get"
+        Me.btnGet.UseVisualStyleBackColor = True
         '
         'Panel2
         '
-        Me.Panel2.Controls.Add(Me.btnRefresh)
+        Me.Panel2.Controls.Add(Me.btnExport)
         Me.Panel2.Controls.Add(Me.tabControlMain)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel2.Location = New System.Drawing.Point(10, 110)
@@ -1044,15 +1044,15 @@ Partial Class eLInfo
         Me.Panel2.Size = New System.Drawing.Size(974, 633)
         Me.Panel2.TabIndex = 96
         '
-        'btnRefresh
+        'btnExport
         '
-        Me.btnRefresh.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnRefresh.Location = New System.Drawing.Point(906, 11)
-        Me.btnRefresh.Name = "btnRefresh"
-        Me.btnRefresh.Size = New System.Drawing.Size(54, 20)
-        Me.btnRefresh.TabIndex = 95
-        Me.btnRefresh.Text = "Export"
-        Me.btnRefresh.UseVisualStyleBackColor = True
+        Me.btnExport.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnExport.Location = New System.Drawing.Point(906, 11)
+        Me.btnExport.Name = "btnExport"
+        Me.btnExport.Size = New System.Drawing.Size(54, 20)
+        Me.btnExport.TabIndex = 95
+        Me.btnExport.Text = "Export"
+        Me.btnExport.UseVisualStyleBackColor = True
         '
         'eLInfo
         '
@@ -1124,7 +1124,7 @@ Partial Class eLInfo
     Friend WithEvents grdCurrent As System.Windows.Forms.DataGridView
     Friend WithEvents tbHistory As System.Windows.Forms.TabPage
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnGet As System.Windows.Forms.Button
     Friend WithEvents grdHist As System.Windows.Forms.DataGridView
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
@@ -1143,7 +1143,7 @@ Partial Class eLInfo
     Friend WithEvents grdDuration As System.Windows.Forms.DataGridView
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents grDuration As System.Windows.Forms.DataVisualization.Charting.Chart
-    Friend WithEvents btnRefresh As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
     Private WithEvents lblStatus As System.Windows.Forms.Label
     Friend WithEvents txtMessage As System.Windows.Forms.TextBox
     Friend WithEvents tbErrors As System.Windows.Forms.TabPage

@@ -53,7 +53,7 @@ Public Class eLInfo
         LoadInfo()
 
         tabControlMain.SelectedTab = tbCurrent
-        TabControl1_SelectedIndexChanged(Nothing, Nothing)
+        tabControlMain_SelectedIndexChanged(Nothing, Nothing)
         RefreshGridNames = True
     End Sub
     Dim Standalone As Boolean
@@ -160,7 +160,7 @@ Public Class eLInfo
         Dim ds As DataSet = serv.GetDataTable(sql)
         Return ds.Tables(0)
     End Function
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnGet_Click(sender As Object, e As EventArgs) Handles btnGet.Click
         LicenseCode = txtLicenseCode.Text.Trim
         RefreshGridNames = True
         tabControlMain.SelectedIndex = 0
@@ -194,7 +194,7 @@ Public Class eLInfo
         End If
     End Sub
 
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabControlMain.SelectedIndexChanged
+    Private Sub tabControlMain_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabControlMain.SelectedIndexChanged
         Me.tabControlMain.SelectedTab.Controls.Add(pnlCurrent)
         pnlCurrent.SendToBack()
 
@@ -259,7 +259,7 @@ Public Class eLInfo
     End Sub
 
 
-    Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
+    Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
         Try
             Dim datagrid As DataGridView
             If tabControlMain.SelectedTab Is tbConcurrent Then

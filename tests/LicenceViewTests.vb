@@ -49,11 +49,11 @@ Public Class LicenceViewTests
     Public Sub GetShowsTheTypedLicenceAndAnEmptyBoxChangesNothing()
         Using form As eLInfo = OpenInfo()
             LicenceCodeBox(form).Text = ""
-            form.Button1.PerformClick()
+            form.btnGet.PerformClick()
             Assert.Equal("Harbour Pump Works", form.txtCompany.Text)
 
             LicenceCodeBox(form).Text = StandaloneLicence
-            form.Button1.PerformClick()
+            form.btnGet.PerformClick()
             Assert.Equal({"Delta Process Design", "Subscription", "365 Days"}, {form.txtCompany.Text, form.txtType.Text, form.txtEndDate.Text})
             Assert.Equal("Standalone", form.grdFeatures.Columns(1).HeaderText)
             Assert.False(form.grdFeatures.Columns(5).Visible)
@@ -72,7 +72,7 @@ Public Class LicenceViewTests
                                        ClickCell(form.grdCurrent, 3, row)
                                    End Sub)
             Assert.Equal({"Successfully deactivated license for computer ID ", "License deactivation failed for computer ID "}, messages)
-            form.Button1.PerformClick()
+            form.btnGet.PerformClick()
             Assert.DoesNotContain(Rows(form.grdCurrent), Function(r) r(0) = "DESIGN-LT07")
             Assert.Equal(CStr(active - 1), form.txtActiveCount.Text)
         End Using

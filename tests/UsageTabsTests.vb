@@ -82,7 +82,7 @@ Public Class UsageTabsTests
         Using form As eLInfo = OpenInfo()
             form.tabControlMain.SelectedTab = form.tbErrors
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString & ".csv")
-            Assert.Equal({"File saved To: " & file}, Dialogs(Sub() form.btnRefresh.PerformClick(), file))
+            Assert.Equal({"File saved To: " & file}, Dialogs(Sub() form.btnExport.PerformClick(), file))
             Dim lines() As String = IO.File.ReadAllLines(file)
             Assert.Equal("Computer Name,Date,Application/Module,Description", lines(0))
             Assert.Equal("65", lines(1).Split(","c)(0))
@@ -90,11 +90,11 @@ Public Class UsageTabsTests
             IO.File.Delete(file)
 
             form.tabControlMain.SelectedTab = form.tbCurrent
-            Dialogs(Sub() form.btnRefresh.PerformClick(), file)
+            Dialogs(Sub() form.btnExport.PerformClick(), file)
             Assert.Contains("ENG-WS01,7F3A9C21B0D4E815,""Arrow, Fathom"",Deactivate", IO.File.ReadAllLines(file))
             IO.File.Delete(file)
 
-            Assert.Equal({"File saved To: "}, Dialogs(Sub() form.btnRefresh.PerformClick()))
+            Assert.Equal({"File saved To: "}, Dialogs(Sub() form.btnExport.PerformClick()))
             Assert.False(IO.File.Exists(file))
         End Using
     End Sub
