@@ -124,22 +124,22 @@ Public Class Service1
     End Function
     Public Sub BuildCompanyInfo(CompanyIds As List(Of String), Auth As String, webserv As Nalpeiron.RalvevexWSSoapClient, ByRef numLicenses As String)
         Dim DirPath As String
-        Dim fPath As Integer
+        Dim fileNum As Integer
 
         DirPath = Server.MapPath("/")
-        fPath = FreeFile()
+        fileNum = FreeFile()
 
         If System.IO.File.Exists(DirPath & "Company Details.txt") Then
-            FileOpen(fPath, DirPath & "Company Details.txt", OpenMode.Input)
+            FileOpen(fileNum, DirPath & "Company Details.txt", OpenMode.Input)
         Else
             UpdateCompanyInfoFile(CompanyIds, Auth, webserv)
-            FileOpen(fPath, DirPath & "Company Details.txt", OpenMode.Input)
+            FileOpen(fileNum, DirPath & "Company Details.txt", OpenMode.Input)
         End If
 
         Dim lineIn As String
 
-        While Not EOF(fPath)
-            lineIn = LineInput(fPath)
+        While Not EOF(fileNum)
+            lineIn = LineInput(fileNum)
             Dim vals() As String
             vals = Split(lineIn, ";")
             Dim Company As New CompanyInfo
@@ -153,7 +153,7 @@ Public Class Service1
         End While
 
 
-        FileClose(fPath)
+        FileClose(fileNum)
 
     End Sub
 
@@ -162,12 +162,12 @@ Public Class Service1
         Dim xmldoc = New XmlDocument()
 
         Dim DirPath As String
-        Dim fPath As Integer
+        Dim fileNum As Integer
 
         DirPath = Server.MapPath("/")
-        fPath = FreeFile()
+        fileNum = FreeFile()
 
-        FileOpen(fPath, DirPath & "Company Details.txt", OpenMode.Output)
+        FileOpen(fileNum, DirPath & "Company Details.txt", OpenMode.Output)
 
         For Each CID As String In CompanyIds
             Dim strLicQuery As String = "<data><productid>YOUR_PRODUCT_ID</productid><shafercompanyid>" & CID & "</shafercompanyid></data>"
@@ -184,10 +184,10 @@ Public Class Service1
 
             LicenseList.Replace(",", ";")
             Dim lineOut As String = CID & ";" & CompName & ";" & CompSearch1 & ";" & LicenseList
-            PrintLine(fPath, lineOut)
+            PrintLine(fileNum, lineOut)
         Next
 
-        FileClose(fPath)
+        FileClose(fileNum)
 
     End Sub
 

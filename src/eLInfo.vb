@@ -330,7 +330,7 @@ Public Class eLInfo
 
         Dim sql As String = ""
         Dim datagrid As DataGridView
-        Dim ChartName As DataVisualization.Charting.Chart
+        Dim chart As DataVisualization.Charting.Chart
         Dim ChartType As DataVisualization.Charting.SeriesChartType
         Dim xfield As String = ""
         Dim moduleName As String
@@ -375,7 +375,7 @@ Public Class eLInfo
                 Case tabControlMain.SelectedTab Is tbDuration
                     sql = DurationSQL
                     datagrid = grdDuration
-                    ChartName = grDuration
+                    chart = grDuration
                     xfield = "Application/Module"
                     ChartType = DataVisualization.Charting.SeriesChartType.StackedColumn
                 Case tabControlMain.SelectedTab Is tbConcurrent
@@ -386,12 +386,12 @@ Public Class eLInfo
                 Case tabControlMain.SelectedTab Is tbHistory
                     sql = GeneralSQL
                     datagrid = grdHist
-                    ChartName = grHistory
+                    chart = grHistory
                     xfield = "Date"
                 Case tabControlMain.SelectedTab Is tbErrors
                     sql = ErrorSQL
                     datagrid = grdErrors
-                    ChartName = grErrors
+                    chart = grErrors
                     xfield = "Date"
             End Select
             sql = sql.Replace("{MODULES}", names).Replace("{USERS}", users)
@@ -401,10 +401,10 @@ Public Class eLInfo
             Dim dt2 As DataTable = GetData(sql)
             datagrid.DataSource = dt2
 
-            If ChartName IsNot Nothing Then
-                ChartName.Series.Clear()
-                ChartName.DataBindTable(dt2.DefaultView, xfield)
-                For Each series As DataVisualization.Charting.Series In ChartName.Series
+            If chart IsNot Nothing Then
+                chart.Series.Clear()
+                chart.DataBindTable(dt2.DefaultView, xfield)
+                For Each series As DataVisualization.Charting.Series In chart.Series
                     series.ChartType = ChartType
                 Next
             End If
