@@ -1,7 +1,7 @@
 Imports System.Threading
 Imports System.Web
 Imports System.Xml
-Imports Service1
+Imports CodeBase.Service1
 Imports CodeBase.Nalpeiron
 
 ''' <summary>
